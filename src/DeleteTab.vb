@@ -1,0 +1,59 @@
+Imports System.Data.SQLite
+Public Class DeleteTab
+    Private Sub DeleteTab_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
+        Me.Opacity = Main.Opacity
+        Me.BackColor = Main.BackColor
+        Me.Icon = Main.ico
+
+        ' i supplies the zero-based TabPages index while i2 only counts the passes, so items
+        ' follow tab order and SelectedIndex in Delete_Click names the same page.
+        Dim i As Integer = 0
+        For i2 = 1 To Main.Launcher.TabPages.Count
+            CurrentTabs.Items.Add(Main.Launcher.TabPages.Item(i).Text)
+            i = i + 1
+        Next
+
+        CurrentTabs.Text = "Choose a Tab"
+    End Sub
+
+    Private Sub Delete_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Delete.Click
+        ' Rows are matched by the selected title, so every tab and button sharing that title is
+        ' deleted, while only the one page at SelectedIndex leaves the control.
+        DeleteTabSQ()
+        DeleteButtons()
+        Main.Launcher.TabPages.RemoveAt(CurrentTabs.SelectedIndex)
+        Me.Close()
+    End Sub
+
+    Private Sub Cancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Cancel.Click
+        Me.Close()
+    End Sub
+
+    Private Sub DeleteTabSQ()
+        Dim conn As SQLiteConnection = New SQLiteConnection
+        conn.ConnectionString = "Data Source=" & Main.sPath & "\dock.db;"
+        conn.Open()
+
+        Dim comm As SQLiteCommand = conn.CreateCommand
+        comm.CommandText = "DELETE FROM tabs WHERE title = @title"
+        comm.Parameters.AddWithValue("@title", CurrentTabs.SelectedItem.ToString)
+        comm.ExecuteNonQuery()
+        comm.Dispose()
+
+        conn.Close()
+    End Sub
+
+    Private Sub DeleteButtons()
+        Dim conn As SQLiteConnection = New SQLiteConnection
+        conn.ConnectionString = "Data Source=" & Main.sPath & "\dock.db;"
+        conn.Open()
+
+        Dim comm As SQLiteCommand = conn.CreateCommand
+        comm.CommandText = "DELETE FROM buttons WHERE tab = @tab"
+        comm.Parameters.AddWithValue("@tab", CurrentTabs.SelectedItem.ToString)
+        comm.ExecuteNonQuery()
+        comm.Dispose()
+
+        conn.Close()
+    End Sub
+End Class

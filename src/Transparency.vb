@@ -1,0 +1,47 @@
+Imports System.Data.SQLite
+Public Class Transparency
+
+    Dim OldTransparency As Double
+    Private Sub Transparency_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
+        Dim value As Integer
+        OldTransparency = Main.Opacity
+        value = CInt(Main.Opacity * 100)
+        ' The TrackBar throws unless the value is within 0 to 100.
+        TransparencyValue.Value = value
+
+        Me.Opacity = Main.Opacity
+        Me.BackColor = Main.BackColor
+        Me.Icon = Main.ico
+    End Sub
+
+    Private Sub TransparencyValue_Scroll(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TransparencyValue.Scroll
+
+        ' The slider value is shifted up by 0.1: 40 gives 0.5, 100 gives 1.1.
+        Main.Opacity = (0.1 + (TransparencyValue.Value / 100))
+        Me.Opacity = (0.1 + (TransparencyValue.Value / 100))
+
+        Dim cmd As SQLiteCommand
+        Dim cn As New SQLiteConnection
+        cn.ConnectionString = "Data Source=" & Main.sPath & "\dock.db;"
+
+        cn.Open()
+        cmd = cn.CreateCommand
+        cmd.CommandText = "UPDATE conf SET transparency = @transparency"
+        ' Read back from Main.Opacity so the stored text is what the form holds; every scroll step
+        ' writes once.
+        cmd.Parameters.AddWithValue("@transparency", CStr(Main.Opacity))
+        cmd.ExecuteNonQuery()
+        cmd.Dispose()
+        cn.Close()
+    End Sub
+
+    Private Sub Ok_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Ok.Click
+        Me.Close()
+    End Sub
+
+    Private Sub Cancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Cancel.Click
+        ' OldTransparency was taken in Load, before any scroll changed Main.Opacity.
+        Main.Opacity = OldTransparency
+        Me.Close()
+    End Sub
+End Class
