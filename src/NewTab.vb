@@ -60,6 +60,7 @@ Public Class NewTab
             launchers.Location = New System.Drawing.Point(((index - 1) * 32) + 10, 10)
 
             launchers.Text = index
+            AddHandler launchers.Click, AddressOf Main.Launchers_Click
             index += 1
             x += 1
         Loop
