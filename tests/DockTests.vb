@@ -136,4 +136,16 @@ Public Class DockTests
         Loop
         Assert.True(File.Exists(Path.Combine(folder, "launched")))
     End Sub
+
+    <Fact>
+    Public Sub AboutShowsTheAssemblysVersionDescriptionAndLogo()
+        Run(NewFolder(), Sub(main, forms)
+                             main.AboutItem.PerformClick()
+                             ' My.Application.Info describes the program that runs: here, the test runner.
+                             Dim info As New ApplicationServices.AssemblyInfo(Reflection.Assembly.GetEntryAssembly())
+                             Assert.Equal("Version " & info.Version.ToString, forms.AboutBox.LabelVersion.Text)
+                             Assert.Equal(info.Description, forms.AboutBox.TextBoxDescription.Text)
+                             Assert.NotNull(forms.AboutBox.LogoPictureBox.Image)
+                         End Sub)
+    End Sub
 End Class
