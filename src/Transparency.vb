@@ -16,9 +16,9 @@ Public Class Transparency
 
     Private Sub TransparencyValue_Scroll(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles TransparencyValue.Scroll
 
-        ' The slider value is shifted up by 0.1: 40 gives 0.5, 100 gives 1.1.
-        Main.Opacity = (0.1 + (TransparencyValue.Value / 100))
-        Me.Opacity = (0.1 + (TransparencyValue.Value / 100))
+        ' The slider value is the opacity in percent: 40 gives 0.4, 100 gives 1.
+        Main.Opacity = (TransparencyValue.Value / 100)
+        Me.Opacity = (TransparencyValue.Value / 100)
 
         Dim cmd As SQLiteCommand
         Dim cn As New SQLiteConnection

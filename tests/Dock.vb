@@ -54,6 +54,12 @@ Module Dock
         Return text
     End Function
 
+    ' Moves a slider as a user does: its value changes, then it raises Scroll.
+    Sub Scroll(ByVal slider As TrackBar, ByVal value As Integer)
+        slider.Value = value
+        GetType(TrackBar).GetMethod("OnScroll", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(slider, {EventArgs.Empty})
+    End Sub
+
     ' Opens a control's context menu as a right click does: Windows Forms sends it WM_CONTEXTMENU.
     Sub RightClick(ByVal control As Control)
         Dim message As Message = Message.Create(control.Handle, &H7B, control.Handle, New IntPtr(-1))

@@ -138,6 +138,25 @@ Public Class DockTests
     End Sub
 
     <Fact>
+    Public Sub TransparencySetsStoresAndCancelsTheOpacity()
+        Dim folder As String = NewFolder()
+        Run(folder, Sub(main, forms)
+                        main.TransparencyItem.PerformClick()
+                        Scroll(forms.Transparency.TransparencyValue, 40)
+                        Assert.Equal(0.4, main.Opacity, 2)
+                        forms.Transparency.Ok.PerformClick()
+                    End Sub)
+        Assert.Equal(0.4, Scalar(folder, "SELECT transparency FROM conf"))
+        Run(folder, Sub(main, forms)
+                        Assert.Equal(0.4, main.Opacity, 2)
+                        main.TransparencyItem.PerformClick()
+                        Scroll(forms.Transparency.TransparencyValue, 70)
+                        forms.Transparency.Cancel.PerformClick()
+                        Assert.Equal(0.4, main.Opacity, 2)
+                    End Sub)
+    End Sub
+
+    <Fact>
     Public Sub AboutShowsTheAssemblysVersionDescriptionAndLogo()
         Run(NewFolder(), Sub(main, forms)
                              main.AboutItem.PerformClick()
