@@ -3,7 +3,7 @@
 # ./dock.sh start  builds the dock and starts it
 set -e
 cd "$(dirname "$0")"
-if ! command -v mono >/dev/null || ! command -v xvfb-run >/dev/null || ! ldconfig -p | grep -q libsqlite3.so.0; then
+if ! command -v mono >/dev/null || ! command -v xvfb-run >/dev/null || ! compgen -G "/usr/lib/*/libsqlite3.so.0" >/dev/null; then
     apt-get update
     DEBIAN_FRONTEND=noninteractive apt-get install -y mono-complete xvfb xauth libsqlite3-0
 fi
