@@ -94,12 +94,12 @@ Public Class DockTests
 
                         forms.EditEntry.PathBox.Text = "/bin/sh"
                         Assert.Equal("Either a field is blank or file does not exist.", MessageOf(AddressOf forms.EditEntry.Save.PerformClick))
-                        Assert.Equal("", Scalar(folder, "SELECT path FROM buttons WHERE id = 3"))
+                        Assert.Equal("", Scalar(folder, "SELECT path FROM buttons WHERE id = ?", 3))
 
                         forms.EditEntry.NameBox.Text = "Shell"
                         forms.EditEntry.Save.PerformClick()
-                        Assert.Equal("Shell", Scalar(folder, "SELECT name FROM buttons WHERE id = 3"))
-                        Assert.Equal("/bin/sh", Scalar(folder, "SELECT path FROM buttons WHERE id = 3"))
+                        Assert.Equal("Shell", Scalar(folder, "SELECT name FROM buttons WHERE id = ?", 3))
+                        Assert.Equal("/bin/sh", Scalar(folder, "SELECT path FROM buttons WHERE id = ?", 3))
                         Assert.NotNull(button.Image)
                         Assert.Equal("Shell", main.ToolTip1.GetToolTip(button))
                         Assert.Same(main.ContextMenuStrip2, button.ContextMenuStrip)
