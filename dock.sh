@@ -8,15 +8,15 @@ if ! command -v mono >/dev/null || ! command -v xvfb-run >/dev/null || ! compgen
     DEBIAN_FRONTEND=noninteractive apt-get install -y mono-complete xvfb xauth libsqlite3-0
 fi
 # Without a display, run on a virtual one.
-x() { if [ -n "$DISPLAY" ]; then "$@"; else xvfb-run -a "$@"; fi; }
+on_display() { if [ -n "$DISPLAY" ]; then "$@"; else xvfb-run -a "$@"; fi; }
 case "$1" in
 test)
     dotnet build tests/Tests.vbproj
     packages=$(dotnet nuget locals global-packages --list | sed 's/^global-packages: //')
-    x mono "$packages/xunit.runner.console/2.9.3/tools/net48/xunit.console.exe" tests/bin/Debug/net48/Tests.dll -noappdomain ;;
+    on_display mono "$packages/xunit.runner.console/2.9.3/tools/net48/xunit.console.exe" tests/bin/Debug/net48/Tests.dll -noappdomain ;;
 start)
     dotnet build src/WindowsApplication1.vbproj
-    x mono src/bin/Debug/net48/WindowsApplication1.exe ;;
+    on_display mono src/bin/Debug/net48/WindowsApplication1.exe ;;
 *)
     echo "usage: $0 test|start" >&2; exit 2 ;;
 esac
