@@ -18,7 +18,9 @@ Public Class DeleteTab
 
     Private Sub Delete_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Delete.Click
         ' Rows are matched by the selected title, so every tab and button sharing that title is
-        ' deleted, while only the one page at SelectedIndex leaves the control.
+        ' deleted, while only the one page at SelectedIndex leaves the control. Nothing is done until a
+        ' tab is chosen.
+        If CurrentTabs.SelectedIndex = -1 Then Exit Sub
         DeleteTabSQ()
         DeleteButtons()
         Main.Launcher.TabPages.RemoveAt(CurrentTabs.SelectedIndex)

@@ -16,7 +16,8 @@ Public Class RenameTab
 
     Private Sub Save_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Save.Click
         ' Both updates match rows by the page's current title, so the page text may change only
-        ' after them. A tab must be chosen first: SelectedIndex is -1 otherwise.
+        ' after them. Nothing is done until a tab is chosen: SelectedIndex is -1 before.
+        If CurrentTabs.SelectedIndex = -1 Then Exit Sub
         DoRename()
         RenameButtons()
         Main.Launcher.TabPages(CurrentTabs.SelectedIndex).Text() = TabName.Text

@@ -55,8 +55,10 @@ Public Class DockTests
         Run(folder, Sub(main, forms)
                         AddTab(main, forms, "Tools")
                         main.RenameTabItem.PerformClick()
-                        forms.RenameTab.CurrentTabs.SelectedIndex = 0
                         forms.RenameTab.TabName.Text = "Work"
+                        forms.RenameTab.Save.PerformClick()
+                        Assert.Equal("Tools", main.Launcher.TabPages(0).Text)
+                        forms.RenameTab.CurrentTabs.SelectedIndex = 0
                         forms.RenameTab.Save.PerformClick()
                         Assert.Equal("Work", main.Launcher.TabPages(0).Text)
                     End Sub)
@@ -72,6 +74,8 @@ Public Class DockTests
                         AddTab(main, forms, "Tools")
                         AddTab(main, forms, "Games")
                         main.DeleteTabItem.PerformClick()
+                        forms.DeleteTab.Delete.PerformClick()
+                        Assert.Equal(2, main.Launcher.TabPages.Count)
                         forms.DeleteTab.CurrentTabs.SelectedIndex = 0
                         forms.DeleteTab.Delete.PerformClick()
                         Assert.Equal("Games", main.Launcher.TabPages(0).Text)
