@@ -40,8 +40,11 @@ Public Class Transparency
     End Sub
 
     Private Sub Cancel_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Cancel.Click
-        ' OldTransparency was taken in Load, before any scroll changed Main.Opacity.
+        ' OldTransparency was taken in Load, before any scroll changed Main.Opacity. The slider goes
+        ' back to it and is stored as a scroll stores it, so dock.db drops the cancelled steps too.
         Main.Opacity = OldTransparency
+        TransparencyValue.Value = CInt(OldTransparency * 100)
+        TransparencyValue_Scroll(sender, e)
         Me.Close()
     End Sub
 End Class

@@ -158,6 +158,7 @@ Public Class DockTests
                         forms.Transparency.Cancel.PerformClick()
                         Assert.Equal(0.4, main.Opacity, 2)
                     End Sub)
+        Assert.Equal(0.4, Scalar(folder, "SELECT transparency FROM conf"))
     End Sub
 
     <Fact>
