@@ -15,7 +15,7 @@ Public Class EditEntry
 
     Private Sub BrowsePath_Click(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles BrowsePath.Click
         With OpenFileDialog1
-            .InitialDirectory = CStr(38)
+            .InitialDirectory = Environment.GetFolderPath(Environment.SpecialFolder.ProgramFiles)
             .Title = "Select path to executable"
 
             If .ShowDialog = Windows.Forms.DialogResult.OK Then
@@ -47,6 +47,7 @@ Public Class EditEntry
             ' reloading from the database.
             Dim iconeEXE As Icon = Icon.ExtractAssociatedIcon(PathBox.Text)
             Main.btnCtrl.Image = iconeEXE.ToBitmap
+            iconeEXE.Dispose()
             Main.ToolTip1.SetToolTip(CType(Main.btnCtrl, Control), NameBox.Text)
             Main.ToolTip1.Active = True
 
