@@ -55,7 +55,8 @@ Public Class Main
             Do While reader.Read
                 If reader("path").ToString <> "" Then
                     Dim launchers As Button = page.Controls(CInt(reader("id")) - 1)
-                    launchers.Image = Icon.ExtractAssociatedIcon(reader("path")).ToBitmap
+                    ' A program that is gone keeps its name and menu, but has no icon to show.
+                    If IO.File.Exists(reader("path")) Then launchers.Image = Icon.ExtractAssociatedIcon(reader("path")).ToBitmap
                     ToolTip1.SetToolTip(launchers, reader("name"))
                     launchers.ContextMenuStrip = ContextMenuStrip2
                 End If
@@ -66,10 +67,10 @@ Public Class Main
         cn.Close()
     End Sub
 
-    ' A set button starts its program; an empty one opens EditEntry.
+    ' A set button starts its program; an empty one, or one whose program is gone, opens EditEntry.
     Friend Sub Launchers_Click(ByVal sender As System.Object, ByVal e As System.EventArgs)
         LoadEntry(sender)
-        If btnPath <> "" Then
+        If IO.File.Exists(btnPath) Then
             Process.Start(btnPath)
         Else
             EditEntry.Show()

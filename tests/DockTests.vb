@@ -22,6 +22,7 @@ Public Class DockTests
             Next
         Next
         Scalar(folder, "UPDATE buttons SET name = ?, path = ? WHERE id = ? AND tab = ?", "Shell", "/bin/sh", "2", "Games")
+        Scalar(folder, "UPDATE buttons SET name = ?, path = ? WHERE id = ? AND tab = ?", "Gone", Path.Combine(folder, "gone"), "3", "Games")
 
         Run(folder, Sub(main, forms)
                         Assert.Equal(0.5, main.Opacity)
@@ -33,6 +34,10 @@ Public Class DockTests
                         Assert.Same(main.ContextMenuStrip2, button.ContextMenuStrip)
                         Assert.NotNull(CType(button, Button).Image)
                         Assert.Null(main.Launcher.TabPages(0).Controls(1).ContextMenuStrip)
+
+                        main.Launcher.SelectedIndex = 1
+                        CType(main.Launcher.TabPages(1).Controls(2), Button).PerformClick()
+                        Assert.Equal("Gone", forms.EditEntry.NameBox.Text)
                     End Sub)
     End Sub
 
