@@ -1,11 +1,11 @@
 Public NotInheritable Class AboutBox
 
-    Private Sub AboutBox1_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
-        ' Set the title of the form.
+    Private Sub AboutBox_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles MyBase.Load
         Opacity = Main.Opacity
         ' Copies the main form's current look, so the dialog matches it when shown.
         BackColor = Main.BackColor
         Icon = Main.ico
+        ' Set the title of the form.
         Dim applicationTitle As String
         ' An empty title falls back to the assembly name without extension, so the caption never
         ' reads just "About ".
