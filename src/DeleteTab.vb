@@ -5,12 +5,10 @@ Public Class DeleteTab
         Me.BackColor = Main.BackColor
         Me.Icon = Main.ico
 
-        ' i supplies the zero-based TabPages index while i2 only counts the passes, so items
-        ' follow tab order and SelectedIndex in Delete_Click names the same page.
-        Dim i As Integer = 0
-        For i2 = 1 To Main.Launcher.TabPages.Count
+        ' i is the zero-based TabPages index, so items follow tab order and SelectedIndex in
+        ' Delete_Click names the same page.
+        For i As Integer = 0 To Main.Launcher.TabPages.Count - 1
             CurrentTabs.Items.Add(Main.Launcher.TabPages.Item(i).Text)
-            i = i + 1
         Next
 
         CurrentTabs.Text = "Choose a Tab"

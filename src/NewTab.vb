@@ -39,7 +39,7 @@ Public Class NewTab
         cmd = cn.CreateCommand
         cmd.CommandText = "INSERT INTO tabs VALUES (@title, @index)"
         cmd.Parameters.AddWithValue("@title", TabName.Text)
-        cmd.Parameters.AddWithValue("@index", CStr(NewIndex))
+        cmd.Parameters.AddWithValue("@index", NewIndex)
         cmd.ExecuteNonQuery()
         cmd.Dispose()
         cn.Close()
@@ -47,10 +47,8 @@ Public Class NewTab
     Private Sub CreateButtons()
 
         Dim index As Integer = 1
-        Dim x, count As Integer
-        x = 1
         Dim ButtonIndex As Integer = 1
-        Do While x <= 9
+        Do While index <= 9
             Dim launchers As New Button
 
             Main.Launcher.TabPages(NewIndex).Controls.Add(launchers)
@@ -62,24 +60,21 @@ Public Class NewTab
             launchers.Text = index
             AddHandler launchers.Click, AddressOf Main.Launchers_Click
             index += 1
-            x += 1
         Loop
         Dim cn As New SQLiteConnection
         cn.ConnectionString = "Data Source=" & Main.sPath & "\dock.db;"
         cn.Open()
-        count = 1
         Dim cmd As SQLiteCommand
         ' Button rows are linked to their tab by title, not by index, so the title is the key
         ' later renames must match.
-        Do While count <= 9 'Create the 9 settings by default
+        Do While ButtonIndex <= 9 'Create the 9 settings by default
             cmd = cn.CreateCommand
             cmd.CommandText = "INSERT INTO buttons VALUES (@index,'','',@tab)"
-            cmd.Parameters.AddWithValue("@index", CStr(ButtonIndex))
+            cmd.Parameters.AddWithValue("@index", ButtonIndex)
             cmd.Parameters.AddWithValue("@tab", TabName.Text)
             cmd.ExecuteNonQuery()
             cmd.Dispose()
             ButtonIndex += 1
-            count += 1
         Loop
 
         cn.Close()

@@ -5,11 +5,9 @@ Public Class RenameTab
         Me.Opacity = Main.Opacity
         Me.BackColor = Main.BackColor
         Me.Icon = Main.ico
-        Dim x As Integer = 0
         ' Items are added in page order, so the combo's SelectedIndex is also the page index.
-        For tabs As Integer = 1 To Main.Launcher.TabPages.Count
+        For x As Integer = 0 To Main.Launcher.TabPages.Count - 1
             CurrentTabs.Items.Add(Main.Launcher.TabPages(x).Text)
-            x += 1
         Next
         CurrentTabs.Text = "Choose a Tab"
     End Sub
@@ -20,7 +18,7 @@ Public Class RenameTab
         If CurrentTabs.SelectedIndex = -1 Then Exit Sub
         DoRename()
         RenameButtons()
-        Main.Launcher.TabPages(CurrentTabs.SelectedIndex).Text() = TabName.Text
+        Main.Launcher.TabPages(CurrentTabs.SelectedIndex).Text = TabName.Text
         Me.Close()
     End Sub
 
