@@ -48,7 +48,7 @@ Public Class EditEntry
             Dim iconeEXE As Icon = Icon.ExtractAssociatedIcon(PathBox.Text)
             Main.btnCtrl.Image = iconeEXE.ToBitmap
             iconeEXE.Dispose()
-            Main.ToolTip1.SetToolTip(CType(Main.btnCtrl, Control), NameBox.Text)
+            Main.ToolTip1.SetToolTip(Main.btnCtrl, NameBox.Text)
             Main.ToolTip1.Active = True
 
             Main.btnName = ""

@@ -3,11 +3,9 @@ Public Class Transparency
 
     Dim OldTransparency As Double
     Private Sub Transparency_Load(ByVal sender As System.Object, ByVal e As System.EventArgs) Handles Me.Load
-        Dim value As Integer
         OldTransparency = Main.Opacity
-        value = CInt(Main.Opacity * 100)
         ' The TrackBar throws unless the value is within 0 to 100.
-        TransparencyValue.Value = value
+        TransparencyValue.Value = CInt(Main.Opacity * 100)
 
         Me.Opacity = Main.Opacity
         Me.BackColor = Main.BackColor
